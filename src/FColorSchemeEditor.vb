@@ -33,8 +33,8 @@ Public Class FColorSchemeEditor
         rkEntry = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Autodesk\Inventor")
         sKeyNames = rkEntry.GetSubKeyNames()
 
-        For iCounter = 1 To sKeyNames.GetUpperBound(0)
-            If sKeyNames(iCounter).StartsWith("RegistryVersion") Then
+        For iCounter = 0 To sKeyNames.GetUpperBound(0)
+            If sKeyNames(iCounter).StartsWith("RegistryVersion", StringComparison.OrdinalIgnoreCase) Then
                 ' "RegistryVersion" is 15 characters, so Val reads the number after it. For
                 ' example, "RegistryVersion10.0" gives 10. Only versions 9 and later are offered.
                 dProductID = Val(sKeyNames(iCounter).Substring(15))
@@ -505,9 +505,9 @@ Public Class FColorSchemeEditor
     Private Sub mnuImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuImport.Click
         OpenFileDialog.Filter = "Registry Files |*.reg"
         If OpenFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' This opens the .reg file through its shell association. The grid is not reloaded, so
-            ' File > Refresh is needed to see imported values.
-            System.Diagnostics.Process.Start(OpenFileDialog.FileName)
+            ' This hands the .reg file to regedit, as its shell association does. The grid is not
+            ' reloaded, so File > Refresh is needed to see imported values.
+            System.Diagnostics.Process.Start("regedit", Chr(34) & OpenFileDialog.FileName & Chr(34))
         End If
     End Sub
 

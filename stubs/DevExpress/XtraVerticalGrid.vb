@@ -41,6 +41,7 @@ Namespace DevExpress.XtraVerticalGrid
 
         Public Sub New()
             AutoScroll = True
+            BackColor = SystemColors.Window
         End Sub
 
         Public ReadOnly Property Rows As New List(Of BaseRow)
