@@ -512,8 +512,9 @@ Public Class FColorSchemeEditor
     End Sub
 
     Private Sub mnuRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRefresh.Click
-        ' This rereads the registry for the selected version and discards unsaved edits.
-        ReadColorSchemes(cbProductList.GetItemText(cbProductList.SelectedItem))
+        ' This rereads the registry for the selected version, discards unsaved edits and lists its
+        ' schemes again, so that the list and the table stay in step.
+        cbProductList_SelectedIndexChanged(cbProductList, e)
     End Sub
 #End Region
 
