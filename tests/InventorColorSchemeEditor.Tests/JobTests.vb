@@ -226,6 +226,7 @@ Public Class JobTests
             frmEditor.mnuRefresh.PerformClick()
             SelectScheme(frmEditor, "System(5) - Millennium")
             Assert.Equal(cScheme5Screen.ToArgb(), Current(frmEditor).colScreenColor)
+            Assert.Equal("C:\Textures\5.dds", Current(frmEditor).colEnvironmentTexturePath)
         End Using
     End Sub
 
