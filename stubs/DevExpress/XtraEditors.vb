@@ -34,6 +34,11 @@ Namespace DevExpress.XtraEditors
 
         Private ReadOnly mTip As New System.Windows.Forms.ToolTip
 
+        Public Sub New()
+            ' The button keeps its own face on whatever background it stands.
+            BackColor = SystemColors.Control
+        End Sub
+
         Public ReadOnly Property Appearance As New AppearanceObject
 
         Public Property ToolTip As String
