@@ -149,7 +149,7 @@ Namespace DevExpress.XtraEditors.Repository
         Friend Overrides Sub ShowValue(ByVal editor As Control, ByVal value As Object)
             Dim cbEditor As ComboBox = DirectCast(editor, ComboBox)
             If IsDBNull(value) Then value = 0
-            cbEditor.Items(0) = If(TypeOf value Is Color, value, Color.FromArgb(CInt(value)))
+            cbEditor.Items(0) = Color.FromArgb(CInt(value))
             cbEditor.SelectedIndex = 0
         End Sub
     End Class

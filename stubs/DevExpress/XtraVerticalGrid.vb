@@ -153,10 +153,6 @@ Namespace DevExpress.XtraVerticalGrid
             If mDataSource Is Nothing OrElse BindingContext Is Nothing Then Return
             Dim cmSource As CurrencyManager = DirectCast(BindingContext(mDataSource), CurrencyManager)
             If cmSource Is mManager Then Return
-            If mManager IsNot Nothing Then
-                RemoveHandler mManager.PositionChanged, AddressOf Source_Changed
-                RemoveHandler DirectCast(mManager.List, IBindingList).ListChanged, AddressOf Source_Changed
-            End If
             mManager = cmSource
             AddHandler mManager.PositionChanged, AddressOf Source_Changed
             AddHandler DirectCast(mManager.List, IBindingList).ListChanged, AddressOf Source_Changed
