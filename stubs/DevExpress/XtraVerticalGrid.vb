@@ -91,10 +91,9 @@ Namespace DevExpress.XtraVerticalGrid
         End Function
 
         Private Sub AddRows(ByVal rowList As List(Of BaseRow), ByVal depth As Integer)
-            For Each brRow As BaseRow In rowList
-                Dim brThis As BaseRow = brRow
+            For Each brThis As BaseRow In rowList
                 Dim lblHeader As New Label With {.Text = brThis.Properties.Caption, .AutoSize = False, .TextAlign = ContentAlignment.MiddleLeft,
-                    .Padding = New Padding(depth * 12, 0, 0, 0), .Left = 0, .Height = brThis.Height, .Width = RowHeaderWidth}
+                    .Padding = New Padding(depth * 12, 0, 0, 0), .Height = brThis.Height, .Width = RowHeaderWidth}
                 AddHandler lblHeader.Click, Sub() FocusRow(brThis)
                 If TypeOf brThis Is CategoryRow Then
                     lblHeader.Width = RowHeaderWidth + RecordWidth
