@@ -43,6 +43,7 @@ Public Class FColorSchemeEditor
                 End If
             End If
         Next iCounter
+        rkEntry.Close()
         ' Selecting the first entry raises cbProductList_SelectedIndexChanged, which loads that
         ' version's schemes. If no version key qualified, the list is empty and this assignment
         ' throws.
@@ -53,6 +54,7 @@ Public Class FColorSchemeEditor
         Dim lEntry As Integer
         Dim rsCSEntry As XMLSchemaColor.ColorSchemeRow
         Dim rkEntry As Microsoft.Win32.RegistryKey
+        Dim rkScheme As Microsoft.Win32.RegistryKey
         Dim sColorSchemesKey As String
         Dim dstColor As XMLSchemaColor.ColorSchemeDataTable
         dstColor = dsSchemeColor.ColorScheme
@@ -67,61 +69,63 @@ Public Class FColorSchemeEditor
             ' The subkey name is the scheme's identity. WriteColorSchemes and cmdRemove_Click use
             ' it as the registry key name.
             rsCSEntry.colSchemeName = sKeyNames(lEntry)
-            ' Each value is read with a fresh OpenSubKey on the scheme's key. A value that is
-            ' absent returns Nothing, which ColorFromString maps to 0.
-            rsCSEntry.col2DBottomScreenColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("2DBottomScreenColor"))
-            rsCSEntry.col2DHighlightColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("2DHighlightColor"))
-            rsCSEntry.col2DPrimarySelectColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("2DPrimarySelectColor"))
-            rsCSEntry.col2DScreenColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("2DScreenColor"))
-            rsCSEntry.col2DSheetBorderColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("2DSheetBorderColor"))
-            rsCSEntry.col2DSheetColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("2DSheetColor"))
-            rsCSEntry.col2DTopScreenColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("2DTopScreenColor"))
-            rsCSEntry.col3DThickLine = CType(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("3DThickLine"), Integer)
-            rsCSEntry.col3DThinLine = CType(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("3DThinLine"), Integer)
-            rsCSEntry.colAddPreviewColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("AddPreviewColor"))
-            rsCSEntry.colBackgroundComponentColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("BackgroundComponentColor"))
-            rsCSEntry.colBBoxEdgeColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("BBoxEdgeColor"))
-            rsCSEntry.colBBoxShadedColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("BBoxShadedColor"))
-            rsCSEntry.colBottomScreenColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("BottomScreenColor"))
-            rsCSEntry.colConstrainConstructionColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("ConstrainConstructionColor"))
-            rsCSEntry.colConstrainConstructionColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("ConstrainConstructionColor"))
-            rsCSEntry.colConstrainCurveColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("ConstrainCurveColor"))
-            rsCSEntry.colConstrainCurveColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("ConstrainCurveColor"))
-            rsCSEntry.colCutPreviewColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("CutPreviewColor"))
-            rsCSEntry.colDimensionColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("DimensionColor"))
-            rsCSEntry.colDOFFixedColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("DOFFixedColor"))
-            rsCSEntry.colDOFFreeColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("DOFFreeColor"))
-            rsCSEntry.colDrivenDimensionColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("DrivenDimensionColor"))
-            rsCSEntry.colEnabledInactiveComponentColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("EnabledInactiveComponentColor"))
-            rsCSEntry.colEnvironmentTexturePath = CType(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("EnvironmentTexturePath"), String)
-            rsCSEntry.colFullConstrainConstructionColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("FullConstrainConstructionColor"))
-            rsCSEntry.colFullConstrainCurveColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("FullConstrainCurveColor"))
-            rsCSEntry.colGridColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("GridColor"))
-            rsCSEntry.colHighlightColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("HighlightColor"))
-            rsCSEntry.colIntersectPreviewColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("IntersectPreviewColor"))
-            rsCSEntry.colMeasureColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("MeasureColor"))
-            rsCSEntry.colOverConstrainConstructionColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("OverConstrainConstructionColor"))
-            rsCSEntry.colOverConstrainCurveColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("OverConstrainCurveColor"))
-            rsCSEntry.colPrimarySelectColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("PrimarySelectColor"))
-            rsCSEntry.colReferenceCurveColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("ReferenceCurveColor"))
-            rsCSEntry.colReticleColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("ReticleColor"))
-            rsCSEntry.colScreenColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("ScreenColor"))
-            rsCSEntry.colSecondarySelectColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("SecondarySelectColor"))
-            rsCSEntry.colSickColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("SickColor"))
-            rsCSEntry.colSketchPreviewColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("SketchPreviewColor"))
-            rsCSEntry.colTopScreenColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("TopScreenColor"))
-            rsCSEntry.colTriadOriginColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("TriadOriginColor"))
-            rsCSEntry.colTriadUnselectableColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("TriadUnselectableColor"))
-            rsCSEntry.colTriadXColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("TriadXColor"))
-            rsCSEntry.colTriadYColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("TriadYColor"))
-            rsCSEntry.colTriadZColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("TriadZColor"))
-            rsCSEntry.colUnderConstrainConstructionColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("UnderConstrainConstructionColor"))
-            rsCSEntry.colUnderConstrainCurveColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("UnderConstrainCurveColor"))
-            rsCSEntry.colWorkFeatureColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("WorkFeatureColor"))
-            rsCSEntry.colInclusiveSelectionColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("InclusiveSelectionColor"))
-            rsCSEntry.colExclusiveSelectionColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("ExclusiveSelectionColor"))
-            rsCSEntry.colWorkPlaneColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("WorkPlaneColor"))
-            rsCSEntry.colWorkPlaneBackColor = ColorFromString(rkEntry.OpenSubKey(sKeyNames(lEntry)).GetValue("WorkPlaneBackColor"))
+            ' The scheme's key is opened once for all its values and closed after them. A value
+            ' that is absent returns Nothing, which ColorFromString maps to 0.
+            rkScheme = rkEntry.OpenSubKey(sKeyNames(lEntry))
+            rsCSEntry.col2DBottomScreenColor = ColorFromString(rkScheme.GetValue("2DBottomScreenColor"))
+            rsCSEntry.col2DHighlightColor = ColorFromString(rkScheme.GetValue("2DHighlightColor"))
+            rsCSEntry.col2DPrimarySelectColor = ColorFromString(rkScheme.GetValue("2DPrimarySelectColor"))
+            rsCSEntry.col2DScreenColor = ColorFromString(rkScheme.GetValue("2DScreenColor"))
+            rsCSEntry.col2DSheetBorderColor = ColorFromString(rkScheme.GetValue("2DSheetBorderColor"))
+            rsCSEntry.col2DSheetColor = ColorFromString(rkScheme.GetValue("2DSheetColor"))
+            rsCSEntry.col2DTopScreenColor = ColorFromString(rkScheme.GetValue("2DTopScreenColor"))
+            rsCSEntry.col3DThickLine = CType(rkScheme.GetValue("3DThickLine"), Integer)
+            rsCSEntry.col3DThinLine = CType(rkScheme.GetValue("3DThinLine"), Integer)
+            rsCSEntry.colAddPreviewColor = ColorFromString(rkScheme.GetValue("AddPreviewColor"))
+            rsCSEntry.colBackgroundComponentColor = ColorFromString(rkScheme.GetValue("BackgroundComponentColor"))
+            rsCSEntry.colBBoxEdgeColor = ColorFromString(rkScheme.GetValue("BBoxEdgeColor"))
+            rsCSEntry.colBBoxShadedColor = ColorFromString(rkScheme.GetValue("BBoxShadedColor"))
+            rsCSEntry.colBottomScreenColor = ColorFromString(rkScheme.GetValue("BottomScreenColor"))
+            rsCSEntry.colConstrainConstructionColor = ColorFromString(rkScheme.GetValue("ConstrainConstructionColor"))
+            rsCSEntry.colConstrainConstructionColor = ColorFromString(rkScheme.GetValue("ConstrainConstructionColor"))
+            rsCSEntry.colConstrainCurveColor = ColorFromString(rkScheme.GetValue("ConstrainCurveColor"))
+            rsCSEntry.colConstrainCurveColor = ColorFromString(rkScheme.GetValue("ConstrainCurveColor"))
+            rsCSEntry.colCutPreviewColor = ColorFromString(rkScheme.GetValue("CutPreviewColor"))
+            rsCSEntry.colDimensionColor = ColorFromString(rkScheme.GetValue("DimensionColor"))
+            rsCSEntry.colDOFFixedColor = ColorFromString(rkScheme.GetValue("DOFFixedColor"))
+            rsCSEntry.colDOFFreeColor = ColorFromString(rkScheme.GetValue("DOFFreeColor"))
+            rsCSEntry.colDrivenDimensionColor = ColorFromString(rkScheme.GetValue("DrivenDimensionColor"))
+            rsCSEntry.colEnabledInactiveComponentColor = ColorFromString(rkScheme.GetValue("EnabledInactiveComponentColor"))
+            rsCSEntry.colEnvironmentTexturePath = CType(rkScheme.GetValue("EnvironmentTexturePath"), String)
+            rsCSEntry.colFullConstrainConstructionColor = ColorFromString(rkScheme.GetValue("FullConstrainConstructionColor"))
+            rsCSEntry.colFullConstrainCurveColor = ColorFromString(rkScheme.GetValue("FullConstrainCurveColor"))
+            rsCSEntry.colGridColor = ColorFromString(rkScheme.GetValue("GridColor"))
+            rsCSEntry.colHighlightColor = ColorFromString(rkScheme.GetValue("HighlightColor"))
+            rsCSEntry.colIntersectPreviewColor = ColorFromString(rkScheme.GetValue("IntersectPreviewColor"))
+            rsCSEntry.colMeasureColor = ColorFromString(rkScheme.GetValue("MeasureColor"))
+            rsCSEntry.colOverConstrainConstructionColor = ColorFromString(rkScheme.GetValue("OverConstrainConstructionColor"))
+            rsCSEntry.colOverConstrainCurveColor = ColorFromString(rkScheme.GetValue("OverConstrainCurveColor"))
+            rsCSEntry.colPrimarySelectColor = ColorFromString(rkScheme.GetValue("PrimarySelectColor"))
+            rsCSEntry.colReferenceCurveColor = ColorFromString(rkScheme.GetValue("ReferenceCurveColor"))
+            rsCSEntry.colReticleColor = ColorFromString(rkScheme.GetValue("ReticleColor"))
+            rsCSEntry.colScreenColor = ColorFromString(rkScheme.GetValue("ScreenColor"))
+            rsCSEntry.colSecondarySelectColor = ColorFromString(rkScheme.GetValue("SecondarySelectColor"))
+            rsCSEntry.colSickColor = ColorFromString(rkScheme.GetValue("SickColor"))
+            rsCSEntry.colSketchPreviewColor = ColorFromString(rkScheme.GetValue("SketchPreviewColor"))
+            rsCSEntry.colTopScreenColor = ColorFromString(rkScheme.GetValue("TopScreenColor"))
+            rsCSEntry.colTriadOriginColor = ColorFromString(rkScheme.GetValue("TriadOriginColor"))
+            rsCSEntry.colTriadUnselectableColor = ColorFromString(rkScheme.GetValue("TriadUnselectableColor"))
+            rsCSEntry.colTriadXColor = ColorFromString(rkScheme.GetValue("TriadXColor"))
+            rsCSEntry.colTriadYColor = ColorFromString(rkScheme.GetValue("TriadYColor"))
+            rsCSEntry.colTriadZColor = ColorFromString(rkScheme.GetValue("TriadZColor"))
+            rsCSEntry.colUnderConstrainConstructionColor = ColorFromString(rkScheme.GetValue("UnderConstrainConstructionColor"))
+            rsCSEntry.colUnderConstrainCurveColor = ColorFromString(rkScheme.GetValue("UnderConstrainCurveColor"))
+            rsCSEntry.colWorkFeatureColor = ColorFromString(rkScheme.GetValue("WorkFeatureColor"))
+            rsCSEntry.colInclusiveSelectionColor = ColorFromString(rkScheme.GetValue("InclusiveSelectionColor"))
+            rsCSEntry.colExclusiveSelectionColor = ColorFromString(rkScheme.GetValue("ExclusiveSelectionColor"))
+            rsCSEntry.colWorkPlaneColor = ColorFromString(rkScheme.GetValue("WorkPlaneColor"))
+            rsCSEntry.colWorkPlaneBackColor = ColorFromString(rkScheme.GetValue("WorkPlaneBackColor"))
+            rkScheme.Close()
             rsCSEntry.EndEdit()
             dstColor.Rows.Add(rsCSEntry)
         Next
@@ -325,7 +329,7 @@ Public Class FColorSchemeEditor
         If e.Row.Properties.FieldName = "colScreenColor" Then
             SetBackgroundColor(e.Value)
         End If
-        If e.Row.Properties.FieldName = "col2DScreenColor" Then
+        If e.Row.Properties.FieldName = "col2DSheetColor" Then
             SetBackgroundColor(e.Value)
         End If
     End Sub
@@ -372,7 +376,8 @@ Public Class FColorSchemeEditor
     End Sub
 
     ''' <summary>
-    ''' Dragging only updates the preview. The bound row is written in trkAlpha_MouseUp.
+    ''' Dragging, the keyboard and the mouse wheel all raise Scroll, so the bound row is
+    ''' written here as well as in trkAlpha_MouseUp.
     ''' </summary>
     Private Sub trkAlpha_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trkAlpha.Scroll
         Dim ncolor As System.Drawing.Color
@@ -382,6 +387,7 @@ Public Class FColorSchemeEditor
             ' pure red gives ARGB 0x80FF0000, which is stored as the Int32 -2130771968.
             ncolor = System.Drawing.Color.FromArgb(trkAlpha.Value, pbColor.BackColor.R, pbColor.BackColor.G, pbColor.BackColor.B)
             pbColor.BackColor = ncolor
+            Me.BindingContext(dsSchemeColor.ColorScheme).Current.row(gridColorScheme.FocusedRow.Properties.FieldName) = ncolor.ToArgb
         End If
     End Sub
 
@@ -400,7 +406,7 @@ Public Class FColorSchemeEditor
                     SetBackgroundColor(pbColor.BackColor.ToArgb)
                 End If
 
-                If gridColorScheme.FocusedRow.Properties.FieldName = "col2DScreenColor" Then
+                If gridColorScheme.FocusedRow.Properties.FieldName = "col2DSheetColor" Then
                     SetBackgroundColor(pbColor.BackColor.ToArgb)
                 End If
             End If
@@ -471,6 +477,8 @@ Public Class FColorSchemeEditor
                 rkCSEntry = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(sKeyPath, True)
                 rkCSEntry.DeleteSubKeyTree(sSubKeyName)
             Catch
+            Finally
+                If Not rkCSEntry Is Nothing Then rkCSEntry.Close()
             End Try
         End If
     End Sub

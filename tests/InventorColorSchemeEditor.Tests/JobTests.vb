@@ -119,15 +119,14 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Translucency_FollowsWhileDraggingAndStoresOnRelease()
+    Public Sub Translucency_StoresTheAlphaAsTheSliderMoves()
         Using frmEditor As FColorSchemeEditor = StartEditor()
             SelectScheme(frmEditor, "System(5) - Millennium")
             frmEditor.gridColorScheme.FocusedRow = frmEditor.rowcolScreenColor
+            ' The keyboard and the mouse wheel move the slider without a MouseUp.
             frmEditor.trkAlpha.Value = 100
             Raise(frmEditor.trkAlpha, "OnScroll", EventArgs.Empty)
             Assert.Equal(100, frmEditor.pbColor.BackColor.A)
-            Assert.Equal(cScheme5Screen.ToArgb(), Current(frmEditor).colScreenColor)
-            Raise(frmEditor.trkAlpha, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
             Assert.Equal(Color.FromArgb(100, cScheme5Screen).ToArgb(), Current(frmEditor).colScreenColor)
         End Using
     End Sub
