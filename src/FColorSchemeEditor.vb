@@ -332,6 +332,11 @@ Public Class FColorSchemeEditor
         If e.Row.Properties.FieldName = "col2DSheetColor" Then
             SetBackgroundColor(e.Value)
         End If
+        ' The color preview follows an edit of the focused color row, so that the slider and the
+        ' dialog start from the edited color and not from the one shown before it.
+        If e.Row Is gridColorScheme.FocusedRow AndAlso pbColor.Enabled Then
+            pbColor.BackColor = System.Drawing.Color.FromArgb(e.Value)
+        End If
     End Sub
 
     Private Sub rad3DDocument_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rad3DDocument.CheckedChanged

@@ -123,11 +123,12 @@ Public Class JobTests
         Using frmEditor As FColorSchemeEditor = StartEditor()
             SelectScheme(frmEditor, "System(5) - Millennium")
             frmEditor.gridColorScheme.FocusedRow = frmEditor.rowcolScreenColor
+            Editor(Of ComboBox)(frmEditor, "rowcolScreenColor").SelectedItem = Color.Red
             ' The keyboard and the mouse wheel move the slider without a MouseUp.
             frmEditor.trkAlpha.Value = 100
             Raise(frmEditor.trkAlpha, "OnScroll", EventArgs.Empty)
             Assert.Equal(100, frmEditor.pbColor.BackColor.A)
-            Assert.Equal(Color.FromArgb(100, cScheme5Screen).ToArgb(), Current(frmEditor).colScreenColor)
+            Assert.Equal(Color.FromArgb(100, Color.Red).ToArgb(), Current(frmEditor).colScreenColor)
         End Using
     End Sub
 
