@@ -71,7 +71,7 @@ Partial Class FColorSchemeEditor
     Friend WithEvents rowcolDOFFreeColor As DevExpress.XtraVerticalGrid.Rows.EditorRow
     Friend WithEvents rowcolDOFFixedColor As DevExpress.XtraVerticalGrid.Rows.EditorRow
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdAdd As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents lstSchemeList As DevExpress.XtraEditors.ListBoxControl
     Friend WithEvents cbProductList As System.Windows.Forms.ComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
@@ -193,7 +193,7 @@ Partial Class FColorSchemeEditor
         Me.Label1 = New System.Windows.Forms.Label
         Me.lstSchemeList = New DevExpress.XtraEditors.ListBoxControl
         Me.cmdRemove = New DevExpress.XtraEditors.SimpleButton
-        Me.SimpleButton1 = New DevExpress.XtraEditors.SimpleButton
+        Me.cmdAdd = New DevExpress.XtraEditors.SimpleButton
         Me.OpenFileDialog = New System.Windows.Forms.OpenFileDialog
         Me.SaveFileDialog = New System.Windows.Forms.SaveFileDialog
         Me.ColorDialog = New System.Windows.Forms.ColorDialog
@@ -764,7 +764,7 @@ Partial Class FColorSchemeEditor
         Me.Panel2.Controls.Add(Me.Label1)
         Me.Panel2.Controls.Add(Me.lstSchemeList)
         Me.Panel2.Controls.Add(Me.cmdRemove)
-        Me.Panel2.Controls.Add(Me.SimpleButton1)
+        Me.Panel2.Controls.Add(Me.cmdAdd)
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Left
         Me.Panel2.Location = New System.Drawing.Point(0, 0)
         Me.Panel2.Name = "Panel2"
@@ -856,17 +856,17 @@ Partial Class FColorSchemeEditor
         Me.cmdRemove.Text = "Remove"
         Me.cmdRemove.ToolTip = "Delete an existing color scheme"
         '
-        'SimpleButton1
+        'cmdAdd
         '
-        Me.SimpleButton1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.SimpleButton1.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SimpleButton1.Appearance.Options.UseFont = True
-        Me.SimpleButton1.Location = New System.Drawing.Point(8, 417)
-        Me.SimpleButton1.Name = "SimpleButton1"
-        Me.SimpleButton1.Size = New System.Drawing.Size(112, 32)
-        Me.SimpleButton1.TabIndex = 7
-        Me.SimpleButton1.Text = "Add"
-        Me.SimpleButton1.ToolTip = "Add a new color scheme"
+        Me.cmdAdd.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.cmdAdd.Appearance.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdAdd.Appearance.Options.UseFont = True
+        Me.cmdAdd.Location = New System.Drawing.Point(8, 417)
+        Me.cmdAdd.Name = "cmdAdd"
+        Me.cmdAdd.Size = New System.Drawing.Size(112, 32)
+        Me.cmdAdd.TabIndex = 7
+        Me.cmdAdd.Text = "Add"
+        Me.cmdAdd.ToolTip = "Add a new color scheme"
         '
         'MainMenu
         '

@@ -347,7 +347,7 @@ Public Class FColorSchemeEditor
         WriteColorSchemes(cbProductList.GetItemText(cbProductList.SelectedItem))
     End Sub
 
-    Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
+    Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
         Dim frmAddColorScheme As New FAddColorScheme()
         Dim dtColor As XMLSchemaColor.ColorSchemeDataTable
         Dim rwColSchemes As XMLSchemaColor.ColorSchemeRow

@@ -137,7 +137,7 @@ Public Class JobTests
         Using frmEditor As FColorSchemeEditor = StartEditor()
             Dim iCount As Integer = frmEditor.lstSchemeList.Items.Count
             Answer("OK", Sub(frmAdd) DirectCast(frmAdd, FAddColorScheme).txtNewColorStyleName.Text = "Evening")
-            frmEditor.SimpleButton1.PerformClick()
+            frmEditor.cmdAdd.PerformClick()
             Assert.Equal(iCount + 1, frmEditor.lstSchemeList.Items.Count)
             Assert.Equal("Evening", frmEditor.lstSchemeList.SelectedItem)
             Assert.Equal("Evening", Current(frmEditor).colSchemeName)
