@@ -49,7 +49,7 @@ Public Class FColorSchemeEditor
         ' throws.
         cbProductList.SelectedIndex = 0
     End Sub
-    Private Sub ReadColorSchemes(ByVal PRoduct As String)
+    Private Sub ReadColorSchemes(ByVal Product As String)
         Dim sKeyNames() As String
         Dim lEntry As Integer
         Dim rsCSEntry As XMLSchemaColor.ColorSchemeRow
@@ -60,7 +60,7 @@ Public Class FColorSchemeEditor
         dstColor = dsSchemeColor.ColorScheme
         ' Reloading discards any unsaved grid edits for the previous version.
         dstColor.Rows.Clear()
-        sColorSchemesKey = "Software\Autodesk\Inventor\" & PRoduct & "\System\Preferences\ColorSchemes\Schemes"
+        sColorSchemesKey = "Software\Autodesk\Inventor\" & Product & "\System\Preferences\ColorSchemes\Schemes"
         ' The Schemes key must exist for the chosen version, or rkEntry is Nothing.
         rkEntry = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(sColorSchemesKey)
         sKeyNames = rkEntry.GetSubKeyNames
@@ -243,24 +243,24 @@ Public Class FColorSchemeEditor
         rad3DDocument.Checked = True
     End Sub
     Private Function ColorFromString(ByVal ColorString As String) As Integer
-        Dim ixcolorC As Integer
+        Dim ixcolorR As Integer
+        Dim ixcolorG As Integer
         Dim ixcolorB As Integer
         Dim ixcolorA As Integer
         Dim nwColor As System.Drawing.Color
         Dim lColorVal() As String
-        Dim iCounter As Integer
         If ColorString Is Nothing = False Then
             lColorVal = ColorString.Split(",")
             ' Each field is a fraction from 0 to 1, scaled to a byte. For example, "1,0.5,0,1"
             ' gives R=255, G=CInt(127.5)=128, B=0 and A=255. Val always reads '.' as the decimal
             ' point, whatever the user's culture.
-            iCounter = Math.Abs(CInt(Val(lColorVal(0)) * 255))
-            ixcolorB = Math.Abs(CInt(Val(lColorVal(1)) * 255))
-            ixcolorC = Math.Abs(CInt(Val(lColorVal(2)) * 255))
+            ixcolorR = Math.Abs(CInt(Val(lColorVal(0)) * 255))
+            ixcolorG = Math.Abs(CInt(Val(lColorVal(1)) * 255))
+            ixcolorB = Math.Abs(CInt(Val(lColorVal(2)) * 255))
             ixcolorA = Math.Abs(CInt(Val(lColorVal(3)) * 255))
             ' The registry string lists red, green, blue, alpha, while FromArgb takes alpha first.
             ' So the fourth field becomes the alpha byte.
-            nwColor = System.Drawing.Color.FromArgb(ixcolorA, iCounter, ixcolorB, ixcolorC)
+            nwColor = System.Drawing.Color.FromArgb(ixcolorA, ixcolorR, ixcolorG, ixcolorB)
             ColorFromString = nwColor.ToArgb
         Else
             ' A missing registry value arrives here as Nothing and is stored as 0, which is
