@@ -138,10 +138,8 @@ Public Class FColorSchemeEditor
 
     Private Sub WriteColorSchemes(ByVal Product As String)
         Dim rkCSEntry As Microsoft.Win32.RegistryKey
-        Dim dst As XMLSchemaColor.ColorSchemeDataTable
         Dim sKeyPath As String
         Dim rwColorSchemes As XMLSchemaColor.ColorSchemeRow
-        dst = dsSchemeColor.ColorScheme
         sKeyPath = "Software\Autodesk\Inventor\" & Product & "\System\Preferences\ColorSchemes\Schemes\"
         ' Every value of every remaining row is rewritten, whether or not it was edited.
         For Each rwColorSchemes In dsSchemeColor.ColorScheme
@@ -282,8 +280,6 @@ Public Class FColorSchemeEditor
 
 
     Private Sub lstSchemeList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstSchemeList.SelectedIndexChanged
-        Dim dt As XMLSchemaColor.ColorSchemeDataTable
-        dt = dsSchemeColor.ColorScheme
         ' The list box and the ColorScheme table must hold the same schemes in the same order,
         ' because the list index is used directly as the binding position. Loading, Add and Remove
         ' all keep both in step.
@@ -500,7 +496,6 @@ Public Class FColorSchemeEditor
 
     Private Sub mnuExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExport.Click
         Dim sCommand As String
-        Dim ProcName As String
         Dim TargetKeyName As String
         TargetKeyName = "HKEY_CURRENT_USER\Software\Autodesk\Inventor\" & cbProductList.GetItemText(cbProductList.SelectedItem) & "\System\Preferences\ColorSchemes\Schemes"
         SaveFileDialog.Filter = "Registry Files |*.reg"
@@ -509,8 +504,7 @@ Public Class FColorSchemeEditor
             ' arguments are quoted because paths may contain spaces. Process.Start does not wait
             ' for the export to finish.
             sCommand = "/e " & Chr(34) & SaveFileDialog.FileName & Chr(34) & " " & Chr(34) & TargetKeyName & Chr(34)
-            ProcName = "regedit"
-            System.Diagnostics.Process.Start(ProcName, sCommand)
+            System.Diagnostics.Process.Start("regedit", sCommand)
         End If
 
     End Sub
